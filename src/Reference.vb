@@ -649,6 +649,115 @@ Public Class User
 End Class
 
 '''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.1433"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.mivovik.com/whirlwind")>  _
+Public Class Token
+    
+    Private keyField As String
+    
+    '''<remarks/>
+    Public Property Key() As String
+        Get
+            Return Me.keyField
+        End Get
+        Set
+            Me.keyField = value
+        End Set
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.1433"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.mivovik.com/whirlwind")>  _
+Public Class Response
+    
+    Private messageField As String
+    
+    Private datasetField As System.Data.DataSet
+    
+    Private fileNameField As String
+    
+    Private objFileField() As Byte
+    
+    '''<remarks/>
+    Public Property Message() As String
+        Get
+            Return Me.messageField
+        End Get
+        Set
+            Me.messageField = value
+        End Set
+    End Property
+    
+    '''<remarks/>
+    Public Property Dataset() As System.Data.DataSet
+        Get
+            Return Me.datasetField
+        End Get
+        Set
+            Me.datasetField = value
+        End Set
+    End Property
+    
+    '''<remarks/>
+    Public Property FileName() As String
+        Get
+            Return Me.fileNameField
+        End Get
+        Set
+            Me.fileNameField = value
+        End Set
+    End Property
+    
+    '''<remarks/>
+    <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")>  _
+    Public Property ObjFile() As Byte()
+        Get
+            Return Me.objFileField
+        End Get
+        Set
+            Me.objFileField = value
+        End Set
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.1433"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.mivovik.com/whirlwind")>  _
+Public Class DownloadApplication
+    
+    Private applicationIDField As Integer
+    
+    '''<remarks/>
+    Public Property ApplicationID() As Integer
+        Get
+            Return Me.applicationIDField
+        End Get
+        Set
+            Me.applicationIDField = value
+        End Set
+    End Property
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.1433"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.mivovik.com/whirlwind")>  _
+Public Class ListApplications
+End Class
+
+'''<remarks/>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.1433"),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
  System.ComponentModel.DesignerCategoryAttribute("code")>  _
