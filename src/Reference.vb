@@ -11,6 +11,281 @@ Imports System.Xml.Serialization
 
 
 '''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.1433"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Web.Services.WebServiceBindingAttribute(Name:="ServiceSoap", [Namespace]:="http://www.mivovik.com/whirlwind")>  _
+Partial Public Class Service
+    Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+    
+    Private LoginOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private ProcessRequestOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetRequestObjectOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetFileListObjectOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetObjectSchemaOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetTransformationOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private GetAuthorityObjectTypeOperationCompleted As System.Threading.SendOrPostCallback
+    
+    Private getAppIDGivenSubmissionIDOperationCompleted As System.Threading.SendOrPostCallback
+    
+    '''<remarks/>
+    Public Sub New()
+        MyBase.New
+    End Sub
+    
+    '''<remarks/>
+    Public Event LoginCompleted As LoginCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event ProcessRequestCompleted As ProcessRequestCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event GetRequestObjectCompleted As GetRequestObjectCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event GetFileListObjectCompleted As GetFileListObjectCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event GetObjectSchemaCompleted As GetObjectSchemaCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event GetTransformationCompleted As GetTransformationCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event GetAuthorityObjectTypeCompleted As GetAuthorityObjectTypeCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getAppIDGivenSubmissionIDCompleted As getAppIDGivenSubmissionIDCompletedEventHandler
+    
+    '''<remarks/>
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.mivovik.com/whirlwind/Login", RequestNamespace:="http://www.mivovik.com/whirlwind", ResponseNamespace:="http://www.mivovik.com/whirlwind", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function Login(ByVal userName As String, ByVal password As String) As Token
+        Dim results() As Object = Me.Invoke("Login", New Object() {userName, password})
+        Return CType(results(0),Token)
+    End Function
+    
+    '''<remarks/>
+    Public Overloads Sub LoginAsync(ByVal userName As String, ByVal password As String)
+        Me.LoginAsync(userName, password, Nothing)
+    End Sub
+    
+    '''<remarks/>
+    Public Overloads Sub LoginAsync(ByVal userName As String, ByVal password As String, ByVal userState As Object)
+        If (Me.LoginOperationCompleted Is Nothing) Then
+            Me.LoginOperationCompleted = AddressOf Me.OnLoginOperationCompleted
+        End If
+        Me.InvokeAsync("Login", New Object() {userName, password}, Me.LoginOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnLoginOperationCompleted(ByVal arg As Object)
+        If (Not (Me.LoginCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent LoginCompleted(Me, New LoginCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    '''<remarks/>
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.mivovik.com/whirlwind/ProcessRequest", RequestNamespace:="http://www.mivovik.com/whirlwind", ResponseNamespace:="http://www.mivovik.com/whirlwind", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function ProcessRequest(ByVal token As Token, ByVal request As Request) As Response
+        Dim results() As Object = Me.Invoke("ProcessRequest", New Object() {token, request})
+        Return CType(results(0),Response)
+    End Function
+    
+    '''<remarks/>
+    Public Overloads Sub ProcessRequestAsync(ByVal token As Token, ByVal request As Request)
+        Me.ProcessRequestAsync(token, request, Nothing)
+    End Sub
+    
+    '''<remarks/>
+    Public Overloads Sub ProcessRequestAsync(ByVal token As Token, ByVal request As Request, ByVal userState As Object)
+        If (Me.ProcessRequestOperationCompleted Is Nothing) Then
+            Me.ProcessRequestOperationCompleted = AddressOf Me.OnProcessRequestOperationCompleted
+        End If
+        Me.InvokeAsync("ProcessRequest", New Object() {token, request}, Me.ProcessRequestOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnProcessRequestOperationCompleted(ByVal arg As Object)
+        If (Not (Me.ProcessRequestCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent ProcessRequestCompleted(Me, New ProcessRequestCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    '''<remarks/>
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.mivovik.com/whirlwind/GetRequestObject", RequestNamespace:="http://www.mivovik.com/whirlwind", ResponseNamespace:="http://www.mivovik.com/whirlwind", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetRequestObject() As Request
+        Dim results() As Object = Me.Invoke("GetRequestObject", New Object(-1) {})
+        Return CType(results(0),Request)
+    End Function
+    
+    '''<remarks/>
+    Public Overloads Sub GetRequestObjectAsync()
+        Me.GetRequestObjectAsync(Nothing)
+    End Sub
+    
+    '''<remarks/>
+    Public Overloads Sub GetRequestObjectAsync(ByVal userState As Object)
+        If (Me.GetRequestObjectOperationCompleted Is Nothing) Then
+            Me.GetRequestObjectOperationCompleted = AddressOf Me.OnGetRequestObjectOperationCompleted
+        End If
+        Me.InvokeAsync("GetRequestObject", New Object(-1) {}, Me.GetRequestObjectOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetRequestObjectOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetRequestObjectCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetRequestObjectCompleted(Me, New GetRequestObjectCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    '''<remarks/>
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.mivovik.com/whirlwind/GetFileListObject", RequestNamespace:="http://www.mivovik.com/whirlwind", ResponseNamespace:="http://www.mivovik.com/whirlwind", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetFileListObject() As FileList
+        Dim results() As Object = Me.Invoke("GetFileListObject", New Object(-1) {})
+        Return CType(results(0),FileList)
+    End Function
+    
+    '''<remarks/>
+    Public Overloads Sub GetFileListObjectAsync()
+        Me.GetFileListObjectAsync(Nothing)
+    End Sub
+    
+    '''<remarks/>
+    Public Overloads Sub GetFileListObjectAsync(ByVal userState As Object)
+        If (Me.GetFileListObjectOperationCompleted Is Nothing) Then
+            Me.GetFileListObjectOperationCompleted = AddressOf Me.OnGetFileListObjectOperationCompleted
+        End If
+        Me.InvokeAsync("GetFileListObject", New Object(-1) {}, Me.GetFileListObjectOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetFileListObjectOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetFileListObjectCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetFileListObjectCompleted(Me, New GetFileListObjectCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    '''<remarks/>
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.mivovik.com/whirlwind/GetObjectSchema", RequestNamespace:="http://www.mivovik.com/whirlwind", ResponseNamespace:="http://www.mivovik.com/whirlwind", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetObjectSchema(ByVal objectType As Integer) As String
+        Dim results() As Object = Me.Invoke("GetObjectSchema", New Object() {objectType})
+        Return CType(results(0),String)
+    End Function
+    
+    '''<remarks/>
+    Public Overloads Sub GetObjectSchemaAsync(ByVal objectType As Integer)
+        Me.GetObjectSchemaAsync(objectType, Nothing)
+    End Sub
+    
+    '''<remarks/>
+    Public Overloads Sub GetObjectSchemaAsync(ByVal objectType As Integer, ByVal userState As Object)
+        If (Me.GetObjectSchemaOperationCompleted Is Nothing) Then
+            Me.GetObjectSchemaOperationCompleted = AddressOf Me.OnGetObjectSchemaOperationCompleted
+        End If
+        Me.InvokeAsync("GetObjectSchema", New Object() {objectType}, Me.GetObjectSchemaOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetObjectSchemaOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetObjectSchemaCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetObjectSchemaCompleted(Me, New GetObjectSchemaCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    '''<remarks/>
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.mivovik.com/whirlwind/GetTransformation", RequestNamespace:="http://www.mivovik.com/whirlwind", ResponseNamespace:="http://www.mivovik.com/whirlwind", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetTransformation(ByVal from As Integer, ByVal toType As Integer) As Response
+        Dim results() As Object = Me.Invoke("GetTransformation", New Object() {from, toType})
+        Return CType(results(0),Response)
+    End Function
+    
+    '''<remarks/>
+    Public Overloads Sub GetTransformationAsync(ByVal from As Integer, ByVal toType As Integer)
+        Me.GetTransformationAsync(from, toType, Nothing)
+    End Sub
+    
+    '''<remarks/>
+    Public Overloads Sub GetTransformationAsync(ByVal from As Integer, ByVal toType As Integer, ByVal userState As Object)
+        If (Me.GetTransformationOperationCompleted Is Nothing) Then
+            Me.GetTransformationOperationCompleted = AddressOf Me.OnGetTransformationOperationCompleted
+        End If
+        Me.InvokeAsync("GetTransformation", New Object() {from, toType}, Me.GetTransformationOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetTransformationOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetTransformationCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetTransformationCompleted(Me, New GetTransformationCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    '''<remarks/>
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.mivovik.com/whirlwind/GetAuthorityObjectType", RequestNamespace:="http://www.mivovik.com/whirlwind", ResponseNamespace:="http://www.mivovik.com/whirlwind", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function GetAuthorityObjectType() As Integer
+        Dim results() As Object = Me.Invoke("GetAuthorityObjectType", New Object(-1) {})
+        Return CType(results(0),Integer)
+    End Function
+    
+    '''<remarks/>
+    Public Overloads Sub GetAuthorityObjectTypeAsync()
+        Me.GetAuthorityObjectTypeAsync(Nothing)
+    End Sub
+    
+    '''<remarks/>
+    Public Overloads Sub GetAuthorityObjectTypeAsync(ByVal userState As Object)
+        If (Me.GetAuthorityObjectTypeOperationCompleted Is Nothing) Then
+            Me.GetAuthorityObjectTypeOperationCompleted = AddressOf Me.OnGetAuthorityObjectTypeOperationCompleted
+        End If
+        Me.InvokeAsync("GetAuthorityObjectType", New Object(-1) {}, Me.GetAuthorityObjectTypeOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OnGetAuthorityObjectTypeOperationCompleted(ByVal arg As Object)
+        If (Not (Me.GetAuthorityObjectTypeCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent GetAuthorityObjectTypeCompleted(Me, New GetAuthorityObjectTypeCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    '''<remarks/>
+    <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.mivovik.com/whirlwind/getAppIDGivenSubmissionID", RequestNamespace:="http://www.mivovik.com/whirlwind", ResponseNamespace:="http://www.mivovik.com/whirlwind", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+    Public Function getAppIDGivenSubmissionID(ByVal submissionID As String) As Integer
+        Dim results() As Object = Me.Invoke("getAppIDGivenSubmissionID", New Object() {submissionID})
+        Return CType(results(0),Integer)
+    End Function
+    
+    '''<remarks/>
+    Public Overloads Sub getAppIDGivenSubmissionIDAsync(ByVal submissionID As String)
+        Me.getAppIDGivenSubmissionIDAsync(submissionID, Nothing)
+    End Sub
+    
+    '''<remarks/>
+    Public Overloads Sub getAppIDGivenSubmissionIDAsync(ByVal submissionID As String, ByVal userState As Object)
+        If (Me.getAppIDGivenSubmissionIDOperationCompleted Is Nothing) Then
+            Me.getAppIDGivenSubmissionIDOperationCompleted = AddressOf Me.OngetAppIDGivenSubmissionIDOperationCompleted
+        End If
+        Me.InvokeAsync("getAppIDGivenSubmissionID", New Object() {submissionID}, Me.getAppIDGivenSubmissionIDOperationCompleted, userState)
+    End Sub
+    
+    Private Sub OngetAppIDGivenSubmissionIDOperationCompleted(ByVal arg As Object)
+        If (Not (Me.getAppIDGivenSubmissionIDCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent getAppIDGivenSubmissionIDCompleted(Me, New getAppIDGivenSubmissionIDCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    '''<remarks/>
+    Public Shadows Sub CancelAsync(ByVal userState As Object)
+        MyBase.CancelAsync(userState)
+    End Sub
+End Class
+
+'''<remarks/>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.1433"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
